@@ -7,7 +7,7 @@ Module autoupdate4
     Dim version As String
     Dim leaving = False
     Dim splt As String() = Split(Application.ExecutablePath, "\")
-    Dim NombreDelEjecutable = splt(splt.Count - 1)
+    Dim NombreDelEjecutable = GetFileName(Application.ExecutablePath)
     Dim updateForm As New Form
     Dim Label1 As New Label
     Dim Label2 As New Label

@@ -24,7 +24,8 @@ Public Class fish
         Dim r2 As New Random
         If My.Settings.firsttime = False Then
             ' Only for later runs. The first run keeps the designer's CenterScreen position. The
-            ' offsets keep a 420x173 window on the primary screen.
+            ' offsets keep a 420x173 window on the primary screen. Manual keeps Mono from centring it after Load.
+            StartPosition = FormStartPosition.Manual
             Location = New Point(r.Next(0, Screen.PrimaryScreen.Bounds.Width - 420), r2.Next(0, Screen.PrimaryScreen.Bounds.Height - 173))
         End If
         ' Black is the transparency key, so black pixels of the fish images become see-through on
@@ -35,8 +36,8 @@ Public Class fish
         If My.Settings.moverBB = True Then
             ToolStripMenuItem4.Checked = True
         End If
-        If My.Settings.moverManual = True Then
-            ToolStripMenuItem5.Checked = False
+        If My.Settings.moverManual = False Then
+            ToolStripMenuItem5.Checked = True
         End If
         If My.Settings.micro = True Then
             ToolStripMenuItem6.Checked = True
@@ -67,6 +68,7 @@ Public Class fish
         Else
             Me.Size = New Size(420, 173)
         End If
+        If My.Settings.autoupdate = True Then comprobarUpdate()
     End Sub
     ''' <summary>
     ''' Drags by the cursor's movement since the last move event. Pos is updated even without a
@@ -120,7 +122,7 @@ Public Class fish
                 idle.Enabled = True
             ElseIf opcion = 5 Or opcion = 6 Then
                 startLook()
-            ElseIf opcion = 7 Or opcion = 8 Then
+            ElseIf (opcion = 7 Or opcion = 8) And My.Settings.moverBB = True Then
                 setupMoving(True)
             End If
         Else
@@ -530,7 +532,7 @@ Public Class fish
             ToolStripMenuItem2.Enabled = True
             ToolStripMenuItem3.Enabled = True
             ToolStripMenuItem5.Enabled = True
-            My.Settings.moverManual = True
+            My.Settings.moverManual = Not ToolStripMenuItem5.Checked
             If My.Settings.shitpost = False Then
                 PictureBox1.Image = My.Resources.stand
             Else
@@ -571,15 +573,14 @@ Public Class fish
         Dim myLocation As New Point(Me.Location.X, Me.Location.Y)
         newPoint = location
         oldPoint = myLocation
-        ' The step is rounded to a whole pixel, so the fish ends near the target rather than on
-        ' it. For example, 800 px over 300 ticks gives 2.67, rounded to 3, which travels 900 px.
-        Me.xIncrement = (newPoint.X - oldPoint.X) / mysteriousTime
-        Me.yIncrement = (newPoint.Y - oldPoint.Y) / mysteriousTime
         Me.intervalIncrement = mysteriousTime
     End Sub
 
     Sub goToScreen()
         If intervalIncrement > 0 Then
+            ' Each tick covers the remaining distance over the remaining ticks, so the last one lands on the target.
+            Me.xIncrement = (newPoint.X - Me.Location.X) / intervalIncrement
+            Me.yIncrement = (newPoint.Y - Me.Location.Y) / intervalIncrement
             Me.Location = New Point(Me.Location.X + xIncrement, Me.Location.Y + yIncrement)
             Me.intervalIncrement -= 1
         End If
