@@ -24,7 +24,8 @@ Public Class fish
         Dim r2 As New Random
         If My.Settings.firsttime = False Then
             ' Only for later runs. The first run keeps the designer's CenterScreen position. The
-            ' offsets keep a 420x173 window on the primary screen. Manual keeps Mono from centring it after Load.
+            ' offsets keep a 420x173 window on the primary screen. Manual keeps Mono from centring the
+            ' window again after Load.
             StartPosition = FormStartPosition.Manual
             Location = New Point(r.Next(0, Screen.PrimaryScreen.Bounds.Width - 420), r2.Next(0, Screen.PrimaryScreen.Bounds.Height - 173))
         End If
@@ -105,7 +106,7 @@ Public Class fish
     End Sub
     ''' <summary>
     ''' Fires every 5 s. Next(0, 9) gives 0 to 8, so idle has odds of 5/9, talking 2/9 and moving
-    ''' 2/9.
+    ''' 2/9, the move only while moverBB allows it.
     ''' </summary>
     Private Sub think_Tick(sender As Object, e As EventArgs) Handles think.Tick
         If ModoSilencioToolStripMenuItem.Checked = False Then
@@ -503,7 +504,7 @@ Public Class fish
     End Sub
     ''' <summary>
     ''' True starts an automatic move and blocks touch, the menu actions, manual drag and all
-    ''' behaviour timers until it ends. False undoes that and turns dragging back on.
+    ''' behaviour timers until it ends. False undoes that and gives dragging back unless it is locked.
     ''' </summary>
     Sub setupMoving(lock As Boolean)
         If lock = True Then
@@ -578,7 +579,8 @@ Public Class fish
 
     Sub goToScreen()
         If intervalIncrement > 0 Then
-            ' Each tick covers the remaining distance over the remaining ticks, so the last one lands on the target.
+            ' Each tick covers the remaining distance over the remaining ticks, so the last one lands
+            ' on the target.
             Me.xIncrement = (newPoint.X - Me.Location.X) / intervalIncrement
             Me.yIncrement = (newPoint.Y - Me.Location.Y) / intervalIncrement
             Me.Location = New Point(Me.Location.X + xIncrement, Me.Location.Y + yIncrement)

@@ -164,26 +164,39 @@ Public Class FishTests
     End Sub
 
     <Fact>
-    Public Sub Toggles_AlwaysOnTopLiteDebugAndSilence()
+    Public Sub AlwaysOnTop_TurnsTopMostOff()
         My.Settings.siempreEncima = True
-        My.Settings.lite = False
-        My.Settings.debug = False
-        My.Settings.firsttime = False
-        Dim f = ShowFish(quiet:=False)
+        Dim f = ShowFish()
         Assert.True(f.TopMost)
         f.ToolStripMenuItem7.PerformClick()
         Assert.False(f.TopMost)
+        Assert.False(My.Settings.siempreEncima)
+    End Sub
 
+    <Fact>
+    Public Sub Lite_HalvesTheWindowAndBack()
+        My.Settings.lite = False
+        Dim f = ShowFish()
         f.ToolStripMenuItem10.PerformClick()
         Assert.Equal(New Size(210, 77), f.Size)
         f.ToolStripMenuItem10.PerformClick()
         Assert.Equal(New Size(420, 173), f.Size)
+    End Sub
 
+    <Fact>
+    Public Sub Debug_TurnsTooltipsOnAndOff()
+        My.Settings.debug = False
+        Dim f = ShowFish()
         f.DebugToolStripMenuItem.PerformClick()
         Assert.True(f.ToolTip1.Active)
         f.DebugToolStripMenuItem.PerformClick()
         Assert.False(f.ToolTip1.Active)
+    End Sub
 
+    <Fact>
+    Public Sub Silence_StopsAndRestartsThinking()
+        My.Settings.firsttime = False
+        Dim f = ShowFish(quiet:=False)
         Assert.True(WaitFor(Function() f.think.Enabled))
         f.ModoSilencioToolStripMenuItem.PerformClick()
         Assert.False(f.think.Enabled)

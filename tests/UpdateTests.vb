@@ -63,5 +63,8 @@ Public Class UpdateTests
         Dim asked = AnswerMessageBox(DialogResult.No, Sub() ShowFish())
         Assert.StartsWith("Actualización 9.9.9.9 ", asked)
         Assert.Contains("¿Deseas actualizar ahora?", asked)
+        ' The name the download would be saved under and restarted by: the executable's own.
+        Dim name = GetType(autoupdate4).GetField("NombreDelEjecutable", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        Assert.Equal(IO.Path.GetFileName(Application.ExecutablePath), name.GetValue(Nothing))
     End Sub
 End Class
