@@ -40,48 +40,43 @@ Module autoupdate4
 
             num = 2
             version = StreamReader.ReadToEnd()
-        Catch ex As Exception
-            MsgBox(ex.Message)
 
-        End Try
-
-        'If update version greater than actual version, update
-        If version > My.Application.Info.Version.ToString Then
-            Dim resultatd As MsgBoxResult = MsgBox("Se ha encontrado nuevos datos de actualización v" & version & " para " & Application.ProductName & "." &
+            'If update version greater than actual version, update
+            If New Version(version) > My.Application.Info.Version Then
+                Dim resultatd As MsgBoxResult = MsgBox("Se ha encontrado nuevos datos de actualización v" & version & " para " & Application.ProductName & "." &
 vbCrLf & vbCrLf & "La aplicación descargara la actualización en segundo plano." & vbCrLf & "Cuando la actualización se descargue, la aplicación se reiniciara." &
 vbCrLf & vbCrLf & "¿Deseas actualizar ahora?", vbYesNo + vbInformation, "Actualización " & version & " " & Application.ProductName)
 
-            If resultatd = vbYes Then
-                Try
-
+                If resultatd = vbYes Then
                     Try
-                        System.IO.File.Delete(My.Application.Info.DirectoryPath & "/MTBB_OLD.exe")
-                    Catch ex As Exception
-                        MsgBox(ex.Message)
+
+                        Try
+                            System.IO.File.Delete(My.Application.Info.DirectoryPath & "/MTBB_OLD.exe")
+                        Catch ex As Exception
+                            MsgBox(ex.Message)
+                        End Try
+                    Finally
+                        My.Computer.FileSystem.RenameFile(Application.ExecutablePath, "MTBB_OLD.exe")
                     End Try
-                Finally
-                    My.Computer.FileSystem.RenameFile(Application.ExecutablePath, "MTBB_OLD.exe")
-                End Try
-                num = 3
+                    num = 3
 
-                Dim ParallelWork2 As New System.Threading.Thread(AddressOf mostrarStatusForm)
-                ParallelWork2.Start()
-                num = 4
+                    Dim ParallelWork2 As New System.Threading.Thread(AddressOf mostrarStatusForm)
+                    ParallelWork2.Start()
+                    num = 4
+                End If
+            Else
+                If mostrarMensaje = True Then
+                    MessageBox.Show("No hay nuevas actualizaciones.", "Actualizador", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
             End If
-        Else
-            If mostrarMensaje = True Then
-                MessageBox.Show("No hay nuevas actualizaciones.", "Actualizador", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
-        End If
 
-        'Disconnect from server
-        Try
-            StreamReader.Close()
-            StreamVer.Close()
-        Catch ex As Exception
-        End Try
+            'Disconnect from server
+            Try
+                StreamReader.Close()
+                StreamVer.Close()
+            Catch ex As Exception
+            End Try
 
-        Try
         Catch ex As Exception
             MsgBox(ex.Message)
             If num = 1 Then
@@ -137,9 +132,8 @@ vbCrLf & vbCrLf & "¿Deseas actualizar ahora?", vbYesNo + vbInformation, "Actual
         For Each ctrl In ctrlArray
             GroupBox1.Controls.Add(ctrl)
         Next
-        'Updating
-
-        downloader.DownloadFileAsync(New Uri("http://updates.example/MTBB/MTBB.exe"), My.Application.Info.DirectoryPath + "/" + NombreDelEjecutable)
+        'Updating, once the window is shown, so that no progress comes before it can be shown
+        AddHandler updateForm.Shown, Sub() downloader.DownloadFileAsync(New Uri("http://updates.example/MTBB/MTBB.exe"), My.Application.Info.DirectoryPath + "/" + NombreDelEjecutable)
 
         updateForm.ShowDialog()
     End Sub
@@ -161,6 +155,11 @@ vbCrLf & vbCrLf & "¿Deseas actualizar ahora?", vbYesNo + vbInformation, "Actual
 
     'Update progress bar
     Public Sub Downloader_DownloadProgressChanged(ByVal sender As Object, ByVal e As System.Net.DownloadProgressChangedEventArgs) Handles downloader.DownloadProgressChanged
+        'Progress comes on a pool thread: the window's controls are changed on the window's own thread
+        If updateForm.InvokeRequired Then
+            updateForm.Invoke(New DownloadProgressChangedEventHandler(AddressOf Downloader_DownloadProgressChanged), sender, e)
+            Exit Sub
+        End If
 
         If updateForm.IsHandleCreated Then
             ProgressBar1.Value = e.ProgressPercentage
@@ -175,15 +174,17 @@ vbCrLf & vbCrLf & "¿Deseas actualizar ahora?", vbYesNo + vbInformation, "Actual
 
                 Process.Start(delOld)
                 ProgressBar1.Value = 0
+                Application.DoEvents()
 
                 System.Threading.Thread.Sleep(1000)
                 ProgressBar1.Value = 100
 
                 Label1.Text = "Reiniciar"
                 Label2.Text = "Reiniciando " & Application.ProductName & " ..."
+                Application.DoEvents()
                 System.Threading.Thread.Sleep(2000)
 
-                Process.Start(NombreDelEjecutable)
+                Process.Start(My.Application.Info.DirectoryPath + "/" + NombreDelEjecutable)
                 End
 
             End If

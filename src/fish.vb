@@ -144,6 +144,7 @@ Public Class fish
         ToolStripMenuItem2.Enabled = False
         ToolStripMenuItem3.Enabled = False
         enableTouch = False
+        idle.Enabled = False
         look.Enabled = True
     End Sub
     ''' <summary>
@@ -417,6 +418,10 @@ Public Class fish
         wbfta_timer.Enabled = False
         talk.Enabled = False
         idle.Enabled = False
+        touch.Enabled = False
+        gotoTimer.Enabled = False
+        first_time_intro.Enabled = False
+        first_time_talk.Enabled = False
         enableTouch = False
         ToolStripMenuItem2.Enabled = False
         ToolStripMenuItem3.Enabled = False

@@ -42,9 +42,11 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub MainMenu_KeepsTheAutoupdateSettingAndChecksOnRequest()
-        Publish(My.Application.Info.Version.ToString())
+        ' The running version, with the newline that a file written by hand ends with.
+        Publish(My.Application.Info.Version.ToString() & vbLf)
         My.Settings.autoupdate = True
-        Dim f = ShowFish()
+        Dim f As fish = Nothing
+        Assert.Null(AnswerMessageBox(DialogResult.No, Sub() f = ShowFish()))
         f.ToolStripMenuItem1.PerformClick()
         Application.DoEvents()
         Dim menu = Application.OpenForms.OfType(Of MainMenu).Single()
