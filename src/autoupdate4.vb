@@ -6,7 +6,6 @@ Module autoupdate4
     Public WithEvents downloader As New WebClient
     Dim version As String
     Dim leaving = False
-    Dim splt As String() = Split(Application.ExecutablePath, "\")
     Dim NombreDelEjecutable = GetFileName(Application.ExecutablePath)
     Dim updateForm As New Form
     Dim Label1 As New Label
