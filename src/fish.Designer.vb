@@ -28,23 +28,23 @@ Partial Class fish
         Me.idle = New System.Windows.Forms.Timer(Me.components)
         Me.intro = New System.Windows.Forms.Timer(Me.components)
         Me.desplegable = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MainMenuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DiAlgoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MueveteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem5 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem6 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MoverBBToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BloquearMovimientoManualToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.UsarMicrofonoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripMenuItem7 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SiempreEncimaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.VestidorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem8 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem10 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ModoShitpostToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.LiteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DebugToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
         Me.ModoSilencioToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem9 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SalirToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.wbfta_timer = New System.Windows.Forms.Timer(Me.components)
         Me.look = New System.Windows.Forms.Timer(Me.components)
         Me.talk = New System.Windows.Forms.Timer(Me.components)
@@ -74,86 +74,86 @@ Partial Class fish
         '
         'desplegable
         '
-        Me.desplegable.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripSeparator1, Me.ToolStripMenuItem2, Me.ToolStripMenuItem3, Me.ToolStripSeparator2, Me.ToolStripMenuItem4, Me.ToolStripMenuItem5, Me.ToolStripMenuItem6, Me.ToolStripSeparator3, Me.ToolStripMenuItem7, Me.VestidorToolStripMenuItem, Me.ToolStripSeparator4, Me.ModoSilencioToolStripMenuItem, Me.ToolStripMenuItem9})
+        Me.desplegable.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MainMenuToolStripMenuItem, Me.ToolStripSeparator1, Me.DiAlgoToolStripMenuItem, Me.MueveteToolStripMenuItem, Me.ToolStripSeparator2, Me.MoverBBToolStripMenuItem, Me.BloquearMovimientoManualToolStripMenuItem, Me.UsarMicrofonoToolStripMenuItem, Me.ToolStripSeparator3, Me.SiempreEncimaToolStripMenuItem, Me.VestidorToolStripMenuItem, Me.ToolStripSeparator4, Me.ModoSilencioToolStripMenuItem, Me.SalirToolStripMenuItem})
         Me.desplegable.Name = "desplegable"
         Me.desplegable.Size = New System.Drawing.Size(341, 248)
         '
-        'ToolStripMenuItem1
+        'MainMenuToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(340, 22)
-        Me.ToolStripMenuItem1.Text = "My Talking Billy Bass™"
+        Me.MainMenuToolStripMenuItem.Name = "MainMenuToolStripMenuItem"
+        Me.MainMenuToolStripMenuItem.Size = New System.Drawing.Size(340, 22)
+        Me.MainMenuToolStripMenuItem.Text = "My Talking Billy Bass™"
         '
         'ToolStripSeparator1
         '
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         Me.ToolStripSeparator1.Size = New System.Drawing.Size(337, 6)
         '
-        'ToolStripMenuItem2
+        'DiAlgoToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(340, 22)
-        Me.ToolStripMenuItem2.Text = "Di algo..."
+        Me.DiAlgoToolStripMenuItem.Name = "DiAlgoToolStripMenuItem"
+        Me.DiAlgoToolStripMenuItem.Size = New System.Drawing.Size(340, 22)
+        Me.DiAlgoToolStripMenuItem.Text = "Di algo..."
         '
-        'ToolStripMenuItem3
+        'MueveteToolStripMenuItem
         '
-        Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Size = New System.Drawing.Size(340, 22)
-        Me.ToolStripMenuItem3.Text = "Muevete..."
+        Me.MueveteToolStripMenuItem.Name = "MueveteToolStripMenuItem"
+        Me.MueveteToolStripMenuItem.Size = New System.Drawing.Size(340, 22)
+        Me.MueveteToolStripMenuItem.Text = "Muevete..."
         '
         'ToolStripSeparator2
         '
         Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
         Me.ToolStripSeparator2.Size = New System.Drawing.Size(337, 6)
         '
-        'ToolStripMenuItem4
+        'MoverBBToolStripMenuItem
         '
-        Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Size = New System.Drawing.Size(340, 22)
-        Me.ToolStripMenuItem4.Text = "Permitir que Billy Bass se mueva automáticamente"
+        Me.MoverBBToolStripMenuItem.Name = "MoverBBToolStripMenuItem"
+        Me.MoverBBToolStripMenuItem.Size = New System.Drawing.Size(340, 22)
+        Me.MoverBBToolStripMenuItem.Text = "Permitir que Billy Bass se mueva automáticamente"
         '
-        'ToolStripMenuItem5
+        'BloquearMovimientoManualToolStripMenuItem
         '
-        Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Size = New System.Drawing.Size(340, 22)
-        Me.ToolStripMenuItem5.Text = "Bloquear movimiento manual"
+        Me.BloquearMovimientoManualToolStripMenuItem.Name = "BloquearMovimientoManualToolStripMenuItem"
+        Me.BloquearMovimientoManualToolStripMenuItem.Size = New System.Drawing.Size(340, 22)
+        Me.BloquearMovimientoManualToolStripMenuItem.Text = "Bloquear movimiento manual"
         '
-        'ToolStripMenuItem6
+        'UsarMicrofonoToolStripMenuItem
         '
-        Me.ToolStripMenuItem6.Enabled = False
-        Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
-        Me.ToolStripMenuItem6.Size = New System.Drawing.Size(340, 22)
-        Me.ToolStripMenuItem6.Text = "Usar micrófono"
+        Me.UsarMicrofonoToolStripMenuItem.Enabled = False
+        Me.UsarMicrofonoToolStripMenuItem.Name = "UsarMicrofonoToolStripMenuItem"
+        Me.UsarMicrofonoToolStripMenuItem.Size = New System.Drawing.Size(340, 22)
+        Me.UsarMicrofonoToolStripMenuItem.Text = "Usar micrófono"
         '
         'ToolStripSeparator3
         '
         Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
         Me.ToolStripSeparator3.Size = New System.Drawing.Size(337, 6)
         '
-        'ToolStripMenuItem7
+        'SiempreEncimaToolStripMenuItem
         '
-        Me.ToolStripMenuItem7.Name = "ToolStripMenuItem7"
-        Me.ToolStripMenuItem7.Size = New System.Drawing.Size(340, 22)
-        Me.ToolStripMenuItem7.Text = "Mantener siempre encima"
+        Me.SiempreEncimaToolStripMenuItem.Name = "SiempreEncimaToolStripMenuItem"
+        Me.SiempreEncimaToolStripMenuItem.Size = New System.Drawing.Size(340, 22)
+        Me.SiempreEncimaToolStripMenuItem.Text = "Mantener siempre encima"
         '
         'VestidorToolStripMenuItem
         '
-        Me.VestidorToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem8, Me.ToolStripMenuItem10, Me.DebugToolStripMenuItem})
+        Me.VestidorToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ModoShitpostToolStripMenuItem, Me.LiteToolStripMenuItem, Me.DebugToolStripMenuItem})
         Me.VestidorToolStripMenuItem.Name = "VestidorToolStripMenuItem"
         Me.VestidorToolStripMenuItem.Size = New System.Drawing.Size(340, 22)
         Me.VestidorToolStripMenuItem.Text = "Aspectos™"
         '
-        'ToolStripMenuItem8
+        'ModoShitpostToolStripMenuItem
         '
-        Me.ToolStripMenuItem8.Name = "ToolStripMenuItem8"
-        Me.ToolStripMenuItem8.Size = New System.Drawing.Size(164, 22)
-        Me.ToolStripMenuItem8.Text = "Modo shitpost ඞ"
+        Me.ModoShitpostToolStripMenuItem.Name = "ModoShitpostToolStripMenuItem"
+        Me.ModoShitpostToolStripMenuItem.Size = New System.Drawing.Size(164, 22)
+        Me.ModoShitpostToolStripMenuItem.Text = "Modo shitpost ඞ"
         '
-        'ToolStripMenuItem10
+        'LiteToolStripMenuItem
         '
-        Me.ToolStripMenuItem10.Name = "ToolStripMenuItem10"
-        Me.ToolStripMenuItem10.Size = New System.Drawing.Size(164, 22)
-        Me.ToolStripMenuItem10.Text = "Billy Bass™ Lite®"
+        Me.LiteToolStripMenuItem.Name = "LiteToolStripMenuItem"
+        Me.LiteToolStripMenuItem.Size = New System.Drawing.Size(164, 22)
+        Me.LiteToolStripMenuItem.Text = "Billy Bass™ Lite®"
         '
         'DebugToolStripMenuItem
         '
@@ -172,11 +172,11 @@ Partial Class fish
         Me.ModoSilencioToolStripMenuItem.Size = New System.Drawing.Size(340, 22)
         Me.ModoSilencioToolStripMenuItem.Text = "Desactivar IA"
         '
-        'ToolStripMenuItem9
+        'SalirToolStripMenuItem
         '
-        Me.ToolStripMenuItem9.Name = "ToolStripMenuItem9"
-        Me.ToolStripMenuItem9.Size = New System.Drawing.Size(340, 22)
-        Me.ToolStripMenuItem9.Text = "Salir"
+        Me.SalirToolStripMenuItem.Name = "SalirToolStripMenuItem"
+        Me.SalirToolStripMenuItem.Size = New System.Drawing.Size(340, 22)
+        Me.SalirToolStripMenuItem.Text = "Salir"
         '
         'wbfta_timer
         '
@@ -254,24 +254,24 @@ Partial Class fish
     Friend WithEvents intro As Timer
     Friend WithEvents wbfta_timer As Timer
     Friend WithEvents desplegable As ContextMenuStrip
-    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem2 As ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem3 As ToolStripMenuItem
+    Friend WithEvents MainMenuToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DiAlgoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MueveteToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
     Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
-    Friend WithEvents ToolStripMenuItem4 As ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem5 As ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem6 As ToolStripMenuItem
+    Friend WithEvents MoverBBToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents BloquearMovimientoManualToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents UsarMicrofonoToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
-    Friend WithEvents ToolStripMenuItem7 As ToolStripMenuItem
+    Friend WithEvents SiempreEncimaToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ToolStripSeparator4 As ToolStripSeparator
-    Friend WithEvents ToolStripMenuItem9 As ToolStripMenuItem
+    Friend WithEvents SalirToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents look As Timer
     Friend WithEvents talk As Timer
     Friend WithEvents ps2_outro_timer As Timer
     Friend WithEvents VestidorToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem8 As ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem10 As ToolStripMenuItem
+    Friend WithEvents ModoShitpostToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents LiteToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents touch As Timer
     Friend WithEvents gotoTimer As Timer
     Friend WithEvents ModoSilencioToolStripMenuItem As ToolStripMenuItem

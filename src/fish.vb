@@ -35,23 +35,23 @@ Public Class fish
         TransparencyKey = BackColor
         CheckForIllegalCrossThreadCalls = False
         If My.Settings.moverBB = True Then
-            ToolStripMenuItem4.Checked = True
+            MoverBBToolStripMenuItem.Checked = True
         End If
         If My.Settings.moverManual = False Then
-            ToolStripMenuItem5.Checked = True
+            BloquearMovimientoManualToolStripMenuItem.Checked = True
         End If
         If My.Settings.micro = True Then
-            ToolStripMenuItem6.Checked = True
+            UsarMicrofonoToolStripMenuItem.Checked = True
         End If
         If My.Settings.siempreEncima = True Then
-            ToolStripMenuItem7.Checked = True
+            SiempreEncimaToolStripMenuItem.Checked = True
             TopMost = True
         End If
         If My.Settings.shitpost = True Then
-            ToolStripMenuItem8.Checked = True
+            ModoShitpostToolStripMenuItem.Checked = True
         End If
         If My.Settings.lite = True Then
-            ToolStripMenuItem10.Checked = True
+            LiteToolStripMenuItem.Checked = True
         End If
         If My.Settings.debug = True Then
             DebugToolStripMenuItem.Checked = True
@@ -141,8 +141,8 @@ Public Class fish
         Else
             PictureBox1.Image = My.Resources.look_low
         End If
-        ToolStripMenuItem2.Enabled = False
-        ToolStripMenuItem3.Enabled = False
+        DiAlgoToolStripMenuItem.Enabled = False
+        MueveteToolStripMenuItem.Enabled = False
         enableTouch = False
         idle.Enabled = False
         look.Enabled = True
@@ -183,20 +183,20 @@ Public Class fish
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
+    Private Sub DiAlgoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DiAlgoToolStripMenuItem.Click
         startLook()
     End Sub
 
-    Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
+    Private Sub MueveteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MueveteToolStripMenuItem.Click
         setupMoving(True)
     End Sub
 
-    Private Sub ToolStripMenuItem4_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem4.Click
-        If ToolStripMenuItem4.Checked = False Then
-            ToolStripMenuItem4.Checked = True
+    Private Sub MoverBBToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MoverBBToolStripMenuItem.Click
+        If MoverBBToolStripMenuItem.Checked = False Then
+            MoverBBToolStripMenuItem.Checked = True
             My.Settings.moverBB = True
         Else
-            ToolStripMenuItem4.Checked = False
+            MoverBBToolStripMenuItem.Checked = False
             My.Settings.moverBB = False
         End If
         My.Settings.Save()
@@ -205,44 +205,44 @@ Public Class fish
     ''' <summary>
     ''' This item is a lock, so its Checked state is the inverse of moverManual.
     ''' </summary>
-    Private Sub ToolStripMenuItem5_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem5.Click
-        If ToolStripMenuItem5.Checked = False Then
-            ToolStripMenuItem5.Checked = True
+    Private Sub BloquearMovimientoManualToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BloquearMovimientoManualToolStripMenuItem.Click
+        If BloquearMovimientoManualToolStripMenuItem.Checked = False Then
+            BloquearMovimientoManualToolStripMenuItem.Checked = True
             My.Settings.moverManual = False
         Else
-            ToolStripMenuItem5.Checked = False
+            BloquearMovimientoManualToolStripMenuItem.Checked = False
             My.Settings.moverManual = True
         End If
         My.Settings.Save()
     End Sub
 
-    Private Sub ToolStripMenuItem6_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem6.Click
-        If ToolStripMenuItem6.Checked = False Then
-            ToolStripMenuItem6.Checked = True
+    Private Sub UsarMicrofonoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UsarMicrofonoToolStripMenuItem.Click
+        If UsarMicrofonoToolStripMenuItem.Checked = False Then
+            UsarMicrofonoToolStripMenuItem.Checked = True
             My.Settings.micro = True
         Else
-            ToolStripMenuItem6.Checked = False
+            UsarMicrofonoToolStripMenuItem.Checked = False
             My.Settings.micro = False
         End If
         My.Settings.Save()
     End Sub
 
-    Private Sub ToolStripMenuItem7_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem7.Click
-        If ToolStripMenuItem7.Checked = False Then
-            ToolStripMenuItem7.Checked = True
+    Private Sub SiempreEncimaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SiempreEncimaToolStripMenuItem.Click
+        If SiempreEncimaToolStripMenuItem.Checked = False Then
+            SiempreEncimaToolStripMenuItem.Checked = True
             My.Settings.siempreEncima = True
             TopMost = True
         Else
-            ToolStripMenuItem7.Checked = False
+            SiempreEncimaToolStripMenuItem.Checked = False
             My.Settings.siempreEncima = False
             TopMost = False
         End If
         My.Settings.Save()
     End Sub
 
-    Private Sub ToolStripMenuItem8_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem8.Click
-        If ToolStripMenuItem8.Checked = False Then
-            ToolStripMenuItem8.Checked = True
+    Private Sub ModoShitpostToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ModoShitpostToolStripMenuItem.Click
+        If ModoShitpostToolStripMenuItem.Checked = False Then
+            ModoShitpostToolStripMenuItem.Checked = True
             My.Settings.shitpost = True
             If PictureBox1.Image Is My.Resources.stand_low Then
                 PictureBox1.Image = My.Resources.stand
@@ -260,7 +260,7 @@ Public Class fish
                 PictureBox1.Image = My.Resources.unlook
             End If
         Else
-            ToolStripMenuItem8.Checked = False
+            ModoShitpostToolStripMenuItem.Checked = False
             My.Settings.shitpost = False
             If PictureBox1.Image Is My.Resources.stand Then
                 PictureBox1.Image = My.Resources.stand_low
@@ -366,8 +366,8 @@ Public Class fish
                 PictureBox1.Image = My.Resources.stand_low
             End If
 
-            ToolStripMenuItem2.Enabled = True
-            ToolStripMenuItem3.Enabled = True
+            DiAlgoToolStripMenuItem.Enabled = True
+            MueveteToolStripMenuItem.Enabled = True
             think.Enabled = True
             enableTouch = True
         End If
@@ -408,7 +408,7 @@ Public Class fish
     ''' <summary>
     ''' Stops every behaviour timer so nothing changes the frame or opacity during the fade-out.
     ''' </summary>
-    Private Sub ToolStripMenuItem9_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem9.Click
+    Private Sub SalirToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SalirToolStripMenuItem.Click
         My.Computer.Audio.Play(My.Resources.ps2_outro, AudioPlayMode.Background)
         ToolTip1.SetToolTip(PictureBox1, "BillyBass está abandonando el plano real, espere un momento...")
         ps2_outro_timer.Enabled = True
@@ -423,9 +423,9 @@ Public Class fish
         first_time_intro.Enabled = False
         first_time_talk.Enabled = False
         enableTouch = False
-        ToolStripMenuItem2.Enabled = False
-        ToolStripMenuItem3.Enabled = False
-        ToolStripMenuItem9.Enabled = False
+        DiAlgoToolStripMenuItem.Enabled = False
+        MueveteToolStripMenuItem.Enabled = False
+        SalirToolStripMenuItem.Enabled = False
         closingfish = True
     End Sub
 
@@ -442,12 +442,12 @@ Public Class fish
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem10_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem10.Click
-        If ToolStripMenuItem10.Checked = False Then
-            ToolStripMenuItem10.Checked = True
+    Private Sub LiteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LiteToolStripMenuItem.Click
+        If LiteToolStripMenuItem.Checked = False Then
+            LiteToolStripMenuItem.Checked = True
             My.Settings.lite = True
         Else
-            ToolStripMenuItem10.Checked = False
+            LiteToolStripMenuItem.Checked = False
             My.Settings.lite = False
         End If
         If My.Settings.lite = True Then
@@ -487,8 +487,8 @@ Public Class fish
             talk.Enabled = False
             idle.Enabled = False
             enableTouch = False
-            ToolStripMenuItem2.Enabled = False
-            ToolStripMenuItem3.Enabled = False
+            DiAlgoToolStripMenuItem.Enabled = False
+            MueveteToolStripMenuItem.Enabled = False
 
         End If
 
@@ -504,8 +504,8 @@ Public Class fish
         My.Computer.Audio.Stop()
         think.Enabled = True
         enableTouch = True
-        ToolStripMenuItem2.Enabled = True
-        ToolStripMenuItem3.Enabled = True
+        DiAlgoToolStripMenuItem.Enabled = True
+        MueveteToolStripMenuItem.Enabled = True
     End Sub
     ''' <summary>
     ''' True starts an automatic move and blocks touch, the menu actions, manual drag and all
@@ -526,19 +526,19 @@ Public Class fish
             talk.Enabled = False
             idle.Enabled = False
             enableTouch = False
-            ToolStripMenuItem2.Enabled = False
-            ToolStripMenuItem3.Enabled = False
-            ToolStripMenuItem5.Enabled = False
+            DiAlgoToolStripMenuItem.Enabled = False
+            MueveteToolStripMenuItem.Enabled = False
+            BloquearMovimientoManualToolStripMenuItem.Enabled = False
             My.Settings.moverManual = False
             randomToScreen()
             gotoTimer.Enabled = True
         Else
             think.Enabled = True
             enableTouch = True
-            ToolStripMenuItem2.Enabled = True
-            ToolStripMenuItem3.Enabled = True
-            ToolStripMenuItem5.Enabled = True
-            My.Settings.moverManual = Not ToolStripMenuItem5.Checked
+            DiAlgoToolStripMenuItem.Enabled = True
+            MueveteToolStripMenuItem.Enabled = True
+            BloquearMovimientoManualToolStripMenuItem.Enabled = True
+            My.Settings.moverManual = Not BloquearMovimientoManualToolStripMenuItem.Checked
             If My.Settings.shitpost = False Then
                 PictureBox1.Image = My.Resources.stand
             Else
@@ -628,11 +628,11 @@ Public Class fish
     Private Sub fish_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
         e.Cancel = True
         If closingfish = False Then
-            ToolStripMenuItem9_Click(sender, e)
+            SalirToolStripMenuItem_Click(sender, e)
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub MainMenuToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MainMenuToolStripMenuItem.Click
         MainMenu.Show()
     End Sub
 

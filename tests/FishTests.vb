@@ -25,11 +25,11 @@ Public Class FishTests
         Assert.Equal(New Size(210, 77), f.Size)
         Assert.Equal(FormBorderStyle.None, f.FormBorderStyle)
         Assert.False(f.TopMost)
-        Assert.False(f.ToolStripMenuItem7.Checked)
-        Assert.True(f.ToolStripMenuItem4.Checked)
-        Assert.True(f.ToolStripMenuItem5.Checked)
-        Assert.True(f.ToolStripMenuItem8.Checked)
-        Assert.True(f.ToolStripMenuItem10.Checked)
+        Assert.False(f.SiempreEncimaToolStripMenuItem.Checked)
+        Assert.True(f.MoverBBToolStripMenuItem.Checked)
+        Assert.True(f.BloquearMovimientoManualToolStripMenuItem.Checked)
+        Assert.True(f.ModoShitpostToolStripMenuItem.Checked)
+        Assert.True(f.LiteToolStripMenuItem.Checked)
         Assert.True(f.DebugToolStripMenuItem.Checked)
         Assert.True(f.ToolTip1.Active)
         Assert.Equal(Colour(My.Resources.stand_low), Frame(f))
@@ -50,7 +50,7 @@ Public Class FishTests
         Assert.False(f.touch.Enabled)
 
         f.first_time_talk.Interval = 1
-        Assert.True(WaitFor(Function() f.ToolStripMenuItem2.Enabled AndAlso Not f.first_time_talk.Enabled AndAlso Not f.look.Enabled))
+        Assert.True(WaitFor(Function() f.DiAlgoToolStripMenuItem.Enabled AndAlso Not f.first_time_talk.Enabled AndAlso Not f.look.Enabled))
         Assert.True(f.desplegable.Enabled)
         Assert.True(My.Settings.moverManual)
         Assert.EndsWith("killerfish.wav", f.ToolTip1.GetToolTip(f.PictureBox1))
@@ -90,16 +90,16 @@ Public Class FishTests
     <Fact>
     Public Sub SaySomething_LooksTalksAndUnlocksWithTouchLocked()
         Dim f = ShowFish()
-        f.ToolStripMenuItem2.PerformClick()
+        f.DiAlgoToolStripMenuItem.PerformClick()
         Assert.Equal(Colour(My.Resources.look), Frame(f))
-        Assert.False(f.ToolStripMenuItem2.Enabled)
-        Assert.False(f.ToolStripMenuItem3.Enabled)
+        Assert.False(f.DiAlgoToolStripMenuItem.Enabled)
+        Assert.False(f.MueveteToolStripMenuItem.Enabled)
         Raise(f.PictureBox1, "OnDoubleClick", EventArgs.Empty)
         Assert.False(f.touch.Enabled)
 
         Assert.True(WaitFor(Function() Frame(f) = Colour(My.Resources.talk)))
-        Assert.True(WaitFor(Function() f.ToolStripMenuItem2.Enabled))
-        Assert.True(f.ToolStripMenuItem3.Enabled)
+        Assert.True(WaitFor(Function() f.DiAlgoToolStripMenuItem.Enabled))
+        Assert.True(f.MueveteToolStripMenuItem.Enabled)
         Assert.True(f.think.Enabled)
         Assert.Equal(Colour(My.Resources.stand), Frame(f))
         Assert.StartsWith("Billy Bass esta reproduciendo:", f.ToolTip1.GetToolTip(f.PictureBox1))
@@ -113,8 +113,8 @@ Public Class FishTests
         f.talk.Interval = 1
         Dim played As New List(Of String)
         For i = 1 To 34
-            f.ToolStripMenuItem2.PerformClick()
-            Assert.True(WaitFor(Function() f.ToolStripMenuItem2.Enabled))
+            f.DiAlgoToolStripMenuItem.PerformClick()
+            Assert.True(WaitFor(Function() f.DiAlgoToolStripMenuItem.Enabled))
             Dim tip = f.ToolTip1.GetToolTip(f.PictureBox1)
             played.Add(tip.Substring(tip.LastIndexOf(vbLf) + 1).Replace(".wav", ""))
         Next
@@ -129,16 +129,16 @@ Public Class FishTests
         f.gotoTimer.Interval = 1
         Dim ticks = 0
         AddHandler f.gotoTimer.Tick, Sub() ticks += 1
-        f.ToolStripMenuItem3.PerformClick()
+        f.MueveteToolStripMenuItem.PerformClick()
         Dim target = Field(Of Point)(f, "newPoint")
-        Assert.False(f.ToolStripMenuItem2.Enabled)
-        Assert.False(f.ToolStripMenuItem5.Enabled)
+        Assert.False(f.DiAlgoToolStripMenuItem.Enabled)
+        Assert.False(f.BloquearMovimientoManualToolStripMenuItem.Enabled)
 
-        Assert.True(WaitFor(Function() f.ToolStripMenuItem3.Enabled, 30))
+        Assert.True(WaitFor(Function() f.MueveteToolStripMenuItem.Enabled, 30))
         Assert.Equal(target, f.Location)
         Assert.InRange(ticks - 1, 200, 600)
         Assert.True(New Rectangle(Point.Empty, Screen.PrimaryScreen.Bounds.Size).Contains(New Rectangle(f.Location, f.Size)))
-        Assert.True(f.ToolStripMenuItem5.Checked)
+        Assert.True(f.BloquearMovimientoManualToolStripMenuItem.Checked)
         Assert.False(My.Settings.moverManual)
     End Sub
 
@@ -150,8 +150,8 @@ Public Class FishTests
         Drag(f, New Point(500, 300), New Point(530, 340))
         Assert.Equal(start + New Size(30, 40), f.Location)
 
-        f.ToolStripMenuItem5.PerformClick()
-        Assert.True(f.ToolStripMenuItem5.Checked)
+        f.BloquearMovimientoManualToolStripMenuItem.PerformClick()
+        Assert.True(f.BloquearMovimientoManualToolStripMenuItem.Checked)
         Drag(f, New Point(500, 300), New Point(600, 400))
         Assert.Equal(start + New Size(30, 40), f.Location)
     End Sub
@@ -168,7 +168,7 @@ Public Class FishTests
         My.Settings.siempreEncima = True
         Dim f = ShowFish()
         Assert.True(f.TopMost)
-        f.ToolStripMenuItem7.PerformClick()
+        f.SiempreEncimaToolStripMenuItem.PerformClick()
         Assert.False(f.TopMost)
         Assert.False(My.Settings.siempreEncima)
     End Sub
@@ -177,9 +177,9 @@ Public Class FishTests
     Public Sub Lite_HalvesTheWindowAndBack()
         My.Settings.lite = False
         Dim f = ShowFish()
-        f.ToolStripMenuItem10.PerformClick()
+        f.LiteToolStripMenuItem.PerformClick()
         Assert.Equal(New Size(210, 77), f.Size)
-        f.ToolStripMenuItem10.PerformClick()
+        f.LiteToolStripMenuItem.PerformClick()
         Assert.Equal(New Size(420, 173), f.Size)
     End Sub
 
@@ -208,9 +208,9 @@ Public Class FishTests
     Public Sub Shitpost_NextFrameComesFromTheLowSet()
         My.Settings.shitpost = False
         Dim f = ShowFish()
-        f.ToolStripMenuItem8.PerformClick()
-        Assert.True(f.ToolStripMenuItem8.Checked)
-        f.ToolStripMenuItem2.PerformClick()
+        f.ModoShitpostToolStripMenuItem.PerformClick()
+        Assert.True(f.ModoShitpostToolStripMenuItem.Checked)
+        f.DiAlgoToolStripMenuItem.PerformClick()
         Assert.Equal(Colour(My.Resources.look_low), Frame(f))
     End Sub
 
@@ -220,10 +220,10 @@ Public Class FishTests
         f.touch.Interval = 300
         Raise(f.PictureBox1, "OnDoubleClick", EventArgs.Empty)
         Assert.Equal(Colour(My.Resources.stare), Frame(f))
-        Assert.False(f.ToolStripMenuItem2.Enabled)
+        Assert.False(f.DiAlgoToolStripMenuItem.Enabled)
         Assert.True(WaitFor(Function() Not f.touch.Enabled))
         Assert.Equal(Colour(My.Resources.stand), Frame(f))
-        Assert.True(f.ToolStripMenuItem2.Enabled)
+        Assert.True(f.DiAlgoToolStripMenuItem.Enabled)
         Assert.True(f.think.Enabled)
     End Sub
 
@@ -234,7 +234,7 @@ Public Class FishTests
         f.Close()
         Assert.True(f.Visible)
         Assert.True(f.ps2_outro_timer.Enabled)
-        Assert.False(f.ToolStripMenuItem9.Enabled)
+        Assert.False(f.SalirToolStripMenuItem.Enabled)
         Assert.False(f.think.Enabled)
         Assert.True(WaitFor(Function() f.Opacity < 0.9))
         ' Stopped here: at 0 the program saves and ends the process, which is this test run's.
@@ -251,17 +251,17 @@ Public Class FishTests
         My.Settings.firsttime = False
         My.Settings.Save()
         Dim f = ShowFish()
-        For Each item In {f.ToolStripMenuItem4, f.ToolStripMenuItem5, f.ToolStripMenuItem7, f.ToolStripMenuItem8, f.ToolStripMenuItem10}
+        For Each item In {f.MoverBBToolStripMenuItem, f.BloquearMovimientoManualToolStripMenuItem, f.SiempreEncimaToolStripMenuItem, f.ModoShitpostToolStripMenuItem, f.LiteToolStripMenuItem}
             item.PerformClick()
         Next
         f.Dispose()
         My.Settings.Reload()
 
         Dim again = ShowFish()
-        Assert.True(again.ToolStripMenuItem4.Checked)
-        Assert.True(again.ToolStripMenuItem5.Checked)
-        Assert.False(again.ToolStripMenuItem7.Checked)
-        Assert.True(again.ToolStripMenuItem8.Checked)
+        Assert.True(again.MoverBBToolStripMenuItem.Checked)
+        Assert.True(again.BloquearMovimientoManualToolStripMenuItem.Checked)
+        Assert.False(again.SiempreEncimaToolStripMenuItem.Checked)
+        Assert.True(again.ModoShitpostToolStripMenuItem.Checked)
         Assert.Equal(New Size(210, 77), again.Size)
         Assert.False(My.Settings.autoupdate)
         Assert.False(My.Settings.firsttime)

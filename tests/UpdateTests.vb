@@ -47,7 +47,7 @@ Public Class UpdateTests
         My.Settings.autoupdate = True
         Dim f As fish = Nothing
         Assert.Null(AnswerMessageBox(DialogResult.No, Sub() f = ShowFish()))
-        f.ToolStripMenuItem1.PerformClick()
+        f.MainMenuToolStripMenuItem.PerformClick()
         Application.DoEvents()
         Dim menu = Application.OpenForms.OfType(Of MainMenu).Single()
         Assert.True(menu.CheckBox1.Checked)
