@@ -5,7 +5,6 @@ Imports System.Windows.Forms
 Module autoupdate4
     Public WithEvents downloader As New WebClient
     Dim version As String
-    Dim leaving = False
     Dim NombreDelEjecutable = GetFileName(Application.ExecutablePath)
     Dim updateForm As New Form
     Dim Label1 As New Label
@@ -176,7 +175,7 @@ vbCrLf & vbCrLf & "¿Deseas actualizar ahora?", vbYesNo + vbInformation, "Actual
                 Application.DoEvents()
 
                 System.Threading.Thread.Sleep(1000)
-                ProgressBar1.Value = 100
+                ProgressBar1.Value = ProgressBar1.Maximum
 
                 Label1.Text = "Reiniciar"
                 Label2.Text = "Reiniciando " & Application.ProductName & " ..."
@@ -187,7 +186,6 @@ vbCrLf & vbCrLf & "¿Deseas actualizar ahora?", vbYesNo + vbInformation, "Actual
                 End
 
             End If
-        Else
         End If
     End Sub
 
