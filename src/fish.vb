@@ -7,13 +7,11 @@ Public Class fish
     ''' Chooses which phase the next look tick runs.
     ''' </summary>
     Dim unlookMode As Boolean = False
-    Dim obj As Object
-    Private thread As Thread = New Thread(AddressOf talkHost)
+    Dim clip As Object
     ''' <summary>
     ''' Set by the playback thread and cleared by talk_Tick.
     ''' </summary>
     Dim finishedPlaying As Boolean
-    Dim exiting As Boolean
     ''' <summary>
     ''' Gate for the double-click reaction. It is false while any sequence or move is running.
     ''' </summary>
@@ -345,14 +343,14 @@ Public Class fish
                 My.Settings.firsttime = False
                 My.Settings.Save()
             End If
-            Dim cosa As New Random
-            Dim luego As String
-            luego = sonidos.Item(cosa.Next(0, sonidos.Count)).ToString
-            ToolTip1.SetToolTip(PictureBox1, "Billy Bass esta reproduciendo:" & vbNewLine & luego & ".wav")
-            ' The picked name must match a resource key. If it doesn't, obj is Nothing, Play fails
+            Dim r As New Random
+            Dim sonido As String
+            sonido = sonidos.Item(r.Next(0, sonidos.Count))
+            ToolTip1.SetToolTip(PictureBox1, "Billy Bass esta reproduciendo:" & vbNewLine & sonido & ".wav")
+            ' The picked name must match a resource key. If it doesn't, clip is Nothing, Play fails
             ' inside talkHost, and the sequence still continues.
-            obj = My.Resources.ResourceManager.GetObject(luego)
-            sonidos.Remove(luego)
+            clip = My.Resources.ResourceManager.GetObject(sonido)
+            sonidos.Remove(sonido)
             talk.Enabled = True
             ' Playback blocks until the clip ends, so it runs on its own thread. The UI learns it
             ' finished through finishedPlaying, polled by the talk timer every 200 ms.
@@ -378,7 +376,7 @@ Public Class fish
     ''' </summary>
     Sub talkHost()
         Try
-            My.Computer.Audio.Play(obj, AudioPlayMode.WaitToComplete)
+            My.Computer.Audio.Play(clip, AudioPlayMode.WaitToComplete)
         Catch ex As Exception
         End Try
 
@@ -562,7 +560,6 @@ Public Class fish
     End Sub
 
     Private newPoint As Point = New Point()
-    Private oldPoint As Point = New Point()
     Private xIncrement, yIncrement As Integer
     Private intervalIncrement As Integer
     Sub randomToScreen()
@@ -576,9 +573,7 @@ Public Class fish
         ' Keeps the target at least 20 px from the top and left edges and leaves room for a
         ' 420x173 window at the bottom and right.
         Dim location = New Point(xRandomizer.Next(20, Screen.PrimaryScreen.Bounds.Width - 420), yRandomizer.Next(20, Screen.PrimaryScreen.Bounds.Height - 173))
-        Dim myLocation As New Point(Me.Location.X, Me.Location.Y)
         newPoint = location
-        oldPoint = myLocation
         Me.intervalIncrement = mysteriousTime
     End Sub
 
