@@ -1,5 +1,5 @@
 ''' <summary>
-''' The fish window's jobs, each driven the way the program drives it: menu items clicked, timers
+''' What the fish window does, each driven the way the program drives it: menu items clicked, timers
 ''' left to tick (shortened where they would make a test slow), events raised on the picture.
 ''' </summary>
 Public Class FishTests
