@@ -569,12 +569,11 @@ Public Class fish
         Dim timeRandomizer As Random = New Random()
 
         ' Gives 200, 300, 400, 500 or 600 ticks of the 10 ms move timer.
-        Dim mysteriousTime As Integer = timeRandomizer.Next(2, 7) * 100
+        Me.intervalIncrement = timeRandomizer.Next(2, 7) * 100
         ' Keeps the target at least 20 px from the top and left edges and leaves room for a
         ' 420x173 window at the bottom and right.
         Dim location = New Point(xRandomizer.Next(20, Screen.PrimaryScreen.Bounds.Width - 420), yRandomizer.Next(20, Screen.PrimaryScreen.Bounds.Height - 173))
         newPoint = location
-        Me.intervalIncrement = mysteriousTime
     End Sub
 
     Sub goToScreen()
