@@ -58,7 +58,7 @@ Public MustInherit Class FishTestBase
     ''' The colour of the shown frame; every placeholder frame has its own.
     ''' </summary>
     Protected Shared Function Frame(f As fish) As Color
-        Return DirectCast(f.PictureBox1.Image, Bitmap).GetPixel(0, 0)
+        Return Colour(DirectCast(f.PictureBox1.Image, Bitmap))
     End Function
 
     Protected Shared Function Colour(b As Bitmap) As Color
